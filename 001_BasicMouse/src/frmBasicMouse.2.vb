@@ -1,0 +1,4 @@
+Partial Public Class frmBasicMouse
+    Inherits System.Windows.Forms.Form
+
+End Class
