@@ -19,8 +19,8 @@ Partial Public Class specialpicbox
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    Friend WithEvents checkbox As System.Windows.Forms.CheckBox
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Public WithEvents checkbox As System.Windows.Forms.CheckBox
+    Public WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(specialpicbox))
         Me.checkbox = New System.Windows.Forms.CheckBox()
