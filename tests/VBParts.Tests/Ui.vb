@@ -1,5 +1,8 @@
 Imports System.Reflection
 
+' The program's state (General, the Win32 stand-in) is one per process: tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Raises a control's protected events the way a user's action would.
 ''' </summary>
