@@ -28,6 +28,7 @@ Public Class Main
         ScrResBPP = My.Computer.Screen.BitsPerPixel
         If AskResChange And ThriDSX = 800 And ThriDSy = 600 Then
             MyRS = New ScreenRes.ScreenResizer
+            ScreenRes.frmScreenRes.ScreenResizer = MyRS
             MyRS.OldBPP = My.Computer.Screen.BitsPerPixel
             MyRS.OldHeight = ThriDSy
             MyRS.OldWidth = ThriDSX

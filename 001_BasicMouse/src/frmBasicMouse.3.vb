@@ -281,7 +281,7 @@ Partial Public Class frmBasicMouse
 
 #Region "Login Info / LogFile"
 
-    Private Sub CheckLogFile()
+    Friend Sub CheckLogFile()
 
         ' Skipped unless P84 is True. The title is then replaced, dropping the version text added
         ' in Load.
