@@ -12,13 +12,13 @@ Public Class Glow
     '
     '      Examples:
     '					Dim MyGlow As New Glow
-    '					MyGlow.a(Me.BtnOK, True)
-    '					MyGlow.a(Me.BtnOK, False)
+    '					MyGlow.MouseEnterEvent(Me.BtnOK, True)
+    '					MyGlow.MouseEnterEvent(Me.BtnOK, False)
     '
     '				 Hovering: True applies the glow, False removes the glow
     '
 
-    Public Sub a(ByVal ctrl As Control, ByVal Hovering As Boolean)
+    Public Sub MouseEnterEvent(ByVal ctrl As Control, ByVal Hovering As Boolean)
 
         ' Because this is True, the ElseIf below is simply the Hovering = True branch; each
         ' branch sets all twelve range values.

@@ -53,6 +53,12 @@ Public Class frmScreenArea
 
     End Sub
 
+    Private Sub picScreenArea_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' The drag ends; the rectangle last drawn by MouseMove is kept for btnStore.
+        m_bAllowDraw = False
+        MyScreenArea = New Rectangle(Math.Min(m_iInitX, e.X), Math.Min(m_iInitY, e.Y), Math.Abs(m_iInitX - e.X), Math.Abs(m_iInitY - e.Y))
+    End Sub
+
     Private Sub frmScreenArea_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         With Me

@@ -8,7 +8,7 @@ Public Class ScreenResizer
     Private Const DM_PELSWIDTH As Integer = &H80000
     Private Const DM_PELSHEIGHT As Integer = &H100000
 
-    Private Structure POINTL
+    Friend Structure POINTL
         ' Ponto (x,y)
         Public x As Integer
         Public y As Integer
@@ -21,7 +21,7 @@ Public Class ScreenResizer
     ''' read wrongly.
     ''' </summary>
     <StructLayout(LayoutKind.Sequential, CharSet:=CharSet.Auto)> _
-    Private Structure DEVMODE
+    Friend Structure DEVMODE
         Private Const CCDEVICENAME As Integer = 32
         Private Const CCFORMNAME As Integer = 32
         <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=CCDEVICENAME)> _
@@ -62,7 +62,7 @@ Public Class ScreenResizer
     ''' <summary>
     ''' All overlapping members share offset 0, so the union keeps the native 8-byte size.
     ''' </summary>
-    <StructLayout(LayoutKind.Explicit)> Private Structure DEVMODE_union1
+    <StructLayout(LayoutKind.Explicit)> Friend Structure DEVMODE_union1
         <FieldOffset(0)> Public dmOrientation As Short
         <FieldOffset(2)> Public dmPaperSize As Short
         <FieldOffset(4)> Public dmPaperLength As Short
@@ -70,7 +70,7 @@ Public Class ScreenResizer
         <FieldOffset(0)> Public dmPosition As POINTL
     End Structure
 
-    <StructLayout(LayoutKind.Explicit)> Private Structure DEVMODE_union2
+    <StructLayout(LayoutKind.Explicit)> Friend Structure DEVMODE_union2
         <FieldOffset(0)> Public dmDisplayFlags As Integer
         <FieldOffset(0)> Public dmNup As Integer
     End Structure
@@ -81,7 +81,7 @@ Public Class ScreenResizer
 
     Private Const DISP_CHANGE_SUCCESSFUL As Integer = 0
 
-    Private Declare Auto Function EnumDisplaySettings Lib "user32.dll" (ByVal lpszDeviceName As String, _
+    Private Declare Auto Function EnumDisplaySettings Lib "user32.dll" (<MarshalAs(UnmanagedType.LPTStr)> ByVal lpszDeviceName As String, _
       ByVal iModeNum As Integer, ByRef lpDevMode As DEVMODE) As Boolean
 
     Private Declare Auto Function ChangeDisplaySettings Lib "user32.dll" (ByRef lpDevMode As DEVMODE, _

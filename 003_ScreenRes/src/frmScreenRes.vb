@@ -116,7 +116,6 @@ Public Class frmScreenRes
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 
-        cScreen = Nothing
         Me.Close()
 
     End Sub

@@ -188,6 +188,7 @@ static void init_modes(void)
         if (dpy) {
             int s = screen(dpy);
             x.width = width(dpy, s); x.height = height(dpy, s); x.bpp = depth(dpy, s);
+            if (x.bpp == 24) x.bpp = 32; /* depth 24 is stored in 32 bits a pixel */
             close(dpy);
         }
     }

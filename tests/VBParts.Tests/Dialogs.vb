@@ -6,12 +6,15 @@ Public Class Dialogs
     Implements IDisposable
 
     Private WithEvents Ticker As New Timer With {.Interval = 50}
-    Private ReadOnly Answers As New Queue(Of String)
+    Private ReadOnly Answers As New Queue(Of Object)
     Private ReadOnly Seen As New List(Of Form)
     Public ReadOnly Shown As New List(Of String)
 
-    ''' <summary>Each answer is a button's text ("OK", "Yes", "&amp;No" ...) for the next dialog in turn.</summary>
-    Public Sub New(ByVal ParamArray buttons() As String)
+    ''' <summary>
+    ''' Each answer is for the next dialog in turn: a button's text ("OK", "Yes" ...) to press, or
+    ''' an Action(Of Form) that does what the user does there.
+    ''' </summary>
+    Public Sub New(ByVal ParamArray buttons() As Object)
         For Each b In buttons
             Answers.Enqueue(b)
         Next
@@ -26,7 +29,10 @@ Public Class Dialogs
             If Not Seen.Contains(f) AndAlso f.Visible Then
                 Seen.Add(f)
                 Shown.Add(f.Text & ": " & AllText(f))
-                If Answers.Count > 0 Then Press(f, Answers.Dequeue())
+                If Answers.Count > 0 Then
+                    Dim answer As Object = Answers.Dequeue()
+                    If TypeOf answer Is String Then Press(f, CStr(answer)) Else CType(answer, Action(Of Form))(f)
+                End If
                 Exit For
             End If
         Next
@@ -44,7 +50,7 @@ Public Class Dialogs
         Return s
     End Function
 
-    Private Shared Function Press(ByVal c As Control, ByVal text As String) As Boolean
+    Public Shared Function Press(ByVal c As Control, ByVal text As String) As Boolean
         For Each child As Control In c.Controls
             If TypeOf child Is Button AndAlso child.Text.Replace("&", "") = text.Replace("&", "") Then
                 CType(child, Button).PerformClick()
