@@ -1,8 +1,11 @@
 ''' <summary>
 ''' Shareware notice shown at exit and when the demo time ends while the program is not
-''' registered. IsActive is shared, so it reads the same from every thread.
+''' registered: the start notice with its own texts. IsActive is shared, so it reads the same
+''' from every thread.
 ''' </summary>
 Public Class frmSplashOut
+    Inherits frmSplashScreen1
+
     Private Shared nIsActive As Boolean
 
     Public Shared Property IsActive() As Boolean
@@ -13,6 +16,13 @@ Public Class frmSplashOut
             nIsActive = Value
         End Set
     End Property
+
+    Public Sub New()
+        MyBase.New()
+        Me.Name = "frmSplashOut"
+        lblTitle.Text = "Thank you for trying BasicMouse"
+        lblInfo.Text = "You are using the shareware version of BasicMouse and BasicBoard. Order the Pro version to keep blocking mouse and keyboard without time limits."
+    End Sub
 
     ''' <summary>
     ''' Runs each time the dialog is shown or hidden, so IsActive is True exactly while it is on
@@ -26,15 +36,6 @@ Public Class frmSplashOut
     Private Sub frmSplashOut_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Cleared on every close path, including Escape and the title bar.
         IsActive = False
-    End Sub
-
-    Private Sub btnOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrder.Click
-        System.Diagnostics.Process.Start(General.OrderPage)
-    End Sub
-
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Close()
     End Sub
 
 End Class
