@@ -97,7 +97,13 @@ namespace DevExpress.XtraEditors
         {
             Appearance = System.Windows.Forms.Appearance.Button;
             TextAlign = ContentAlignment.MiddleCenter;
-            FlatAppearance.CheckedBackColor = SystemColors.ControlDark;
+        }
+
+        // A darker face shows the pressed (checked) state.
+        protected override void OnCheckedChanged(EventArgs e)
+        {
+            BackColor = Checked ? SystemColors.ControlDark : SystemColors.Control;
+            base.OnCheckedChanged(e);
         }
 
         // HotFlat, Flat and Simple give a flat button that lights up under the mouse.
