@@ -38,8 +38,9 @@ Public Class frmWizard
             ' Only Basic Mode needs a valid password to reach the finish page. Advanced Mode skips
             ' the check entirely.
             If chkBasic.Checked Then
+                DxValidationProvider1.Validate()
                 DxValidationProvider2.Validate()
-                If DxValidationProvider2.InvalidControls.Count > 0 Then
+                If DxValidationProvider1.InvalidControls.Count > 0 Or DxValidationProvider2.InvalidControls.Count > 0 Then
                     ' Index 1 is WizConfigurationPage because the pages are added as start,
                     ' configuration, finish. Reordering the Pages list would break this jump back.
                     WizardTemplate2.GotoPage(1)

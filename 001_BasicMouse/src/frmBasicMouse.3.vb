@@ -384,9 +384,9 @@ Partial Public Class frmBasicMouse
             General.MyKeyboard.MyKeyList.Remove(MyKeyCon)
             ' A single unchecked key means not every key is blocked any more.
             General.MyKeyboard.BlockAll = False
-        Else
-            ' Add throws if the key is already present, while Remove of an absent key does
-            ' nothing. Only unchecking touches BlockAll.
+        ElseIf Not General.MyKeyboard.MyKeyList.ContainsKey(MyKeyCon) Then
+            ' Two boxes may share a KeyCon, so the key may be listed already. Only unchecking
+            ' touches BlockAll.
             General.MyKeyboard.MyKeyList.Add(MyKeyCon, True)
         End If
 

@@ -12,7 +12,7 @@ Partial Public Class frmBasicMouse
 
     Private Sub frmBasicMouse_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
 
-        Dispose(True)
+        If Not IsDisposed Then Dispose(True)
         GC.SuppressFinalize(Me)
 
     End Sub
@@ -461,7 +461,7 @@ Partial Public Class frmBasicMouse
                 If AppManager.IsValidUrl(sWebSite) Then
 
                     'already in list ?
-                    If Not (chkWebSites.CheckedItems.Contains(sWebSite)) Then
+                    If Not (chkWebSites.Items.Contains(sWebSite)) Then
 
                         'add to checklistbox
                         chkWebSites.Items.Add(sWebSite, True)
@@ -478,7 +478,7 @@ Partial Public Class frmBasicMouse
                     sWebSite = AppManager.FixURL(sWebSite)
 
                     'already in list ?
-                    If Not (chkWebSites.CheckedItems.Contains(sWebSite)) Then
+                    If Not (chkWebSites.Items.Contains(sWebSite)) Then
 
                         'add to checklistbox
                         chkWebSites.Items.Add(sWebSite, True)
