@@ -358,6 +358,8 @@ Public Class LLKeyboard
     '
      Public Sub HookKeyboard()
         ' overriden windows keys
+        ' A second hook would leave the first one installed with no handle to remove it.
+        If KeyboardHandle <> 0 Then Exit Sub
 
         hookproc = AddressOf KeyboardCallback
               ' Thread id 0 with this process's module handle makes the hook global for the
@@ -410,14 +412,12 @@ Public Class LLKeyboard
         End If
     End Function
 
-    ''' <summary>
-    ''' KeyboardHandle keeps its value after unhooking, so Hooked() still reports True afterwards.
-    ''' </summary>
     Public Sub UnhookKeyboard()
 
         '
         If Hooked() Then
             UnhookWindowsHookEx(KeyboardHandle)
+            KeyboardHandle = 0
         End If
 
 

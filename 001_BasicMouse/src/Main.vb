@@ -49,12 +49,12 @@ Public Class Main
     Sub ActivatePrevInstance(ByVal argStrAppToFind As String)
         '* This prepares variables for the process being found
         Dim appProcess As New Process
-        Dim arrayProcess() As Process = System.Diagnostics.Process.GetProcesses
+        Dim arrayProcess() As Process = System.Diagnostics.Process.GetProcessesByName(argStrAppToFind)
         Dim int64TargetWindowHandle As Long
 
         '* Following little function is useful when application is running, but you want all the processes.
         For Each appProcess In arrayProcess
-            If UCase(appProcess.ProcessName) = UCase(argStrAppToFind) Then
+            If UCase(appProcess.ProcessName) = UCase(argStrAppToFind) AndAlso appProcess.Id <> Process.GetCurrentProcess.Id Then
                 MsgBox("Another instance of " & argStrAppToFind & " is already running on this machine. You cannot run TWO instances at a time. Please use the other instance.")
                 int64TargetWindowHandle = appProcess.Handle.ToInt32
             End If

@@ -14,10 +14,10 @@ Public Class PassCheck
         Dim MyForm As frmExitPassword = My.Forms.frmExitPassword
         ' Cancel leaves PassReceived unchanged, so an earlier answer must not count.
         MyForm.PassReceived = Nothing
-        MyForm.ShowDialog()
-        ' The Activated handler hides and shows the form, which ends ShowDialog early; the form
-        ' is answered once it closes, which clears IsActive.
-        Do While MyForm.IsActive
+        ' Shown modeless: the Activated handler hides and shows the form, which on Windows ends a
+        ' ShowDialog early and under Mono leaves it waiting for good. It is answered once it closes.
+        MyForm.Show()
+        Do While MyForm.Visible
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
