@@ -12,6 +12,7 @@ Public Class StartTests
         Process.Start("chmod", "+x " & Machine.Home & "/prog.sh").WaitForExit()
         UseRunProg = True
         RunProg = Machine.Home & "/prog.sh"
+        RunBrowser = True
         Dim notice As String = Nothing
         ' The notifier rises while the message is up: what it says is read before the answer.
         Dim ok As Action(Of Form) = Sub(f)
@@ -33,7 +34,7 @@ Public Class StartTests
             Assert.Empty(keys.Events)
             Assert.Empty(mouse.Events)
             Assert.True(CType(b.Field("_TrayIcon"), NotifyIcon).Visible)
-            Assert.Equal(New Object() {"http://www.funbrain.com"}, Blocking.Browser().lstSites.Items.Cast(Of Object).ToArray())
+            Assert.Equal(New Object() {"http://www.funbrain.com"}, b.Browser().lstSites.Items.Cast(Of Object).ToArray())
             Assert.True(Blocking.Pump(Function() File.Exists(ran)))
         End Using
     End Sub
