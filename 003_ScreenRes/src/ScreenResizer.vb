@@ -81,10 +81,10 @@ Public Class ScreenResizer
 
     Private Const DISP_CHANGE_SUCCESSFUL As Integer = 0
 
-    Private Declare Auto Function EnumDisplaySettings Lib "user32.dll" (<MarshalAs(UnmanagedType.LPTStr)> ByVal lpszDeviceName As String, _
+    Friend Declare Auto Function EnumDisplaySettings Lib "user32.dll" (<MarshalAs(UnmanagedType.LPTStr)> ByVal lpszDeviceName As String, _
       ByVal iModeNum As Integer, ByRef lpDevMode As DEVMODE) As Boolean
 
-    Private Declare Auto Function ChangeDisplaySettings Lib "user32.dll" (ByRef lpDevMode As DEVMODE, _
+    Friend Declare Auto Function ChangeDisplaySettings Lib "user32.dll" (ByRef lpDevMode As DEVMODE, _
       ByVal dwFlags As Integer) As Integer
 
     <DllImport("gdi32.dll", EntryPoint:="GetDeviceCaps")> _

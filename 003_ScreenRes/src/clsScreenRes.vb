@@ -17,18 +17,6 @@ Public Class clsScreenRes
     Private Const DM_PELSHEIGHT As Integer = &H100000
     Private Const DM_DISPLAYFREQUENCY As Integer = &H400000
 
-    ' DllImport rather than Declare: a Declare passes its String by reference, and Mono can't
-    ' marshal Nothing that way.
-    <DllImport("user32.dll", CharSet:=CharSet.Auto)> _
-    Private Shared Function EnumDisplaySettings(ByVal lpszDeviceName As String, _
-      ByVal iModeNum As Integer, ByRef lpDevMode As ScreenResizer.DEVMODE) As Boolean
-    End Function
-
-    <DllImport("user32.dll", CharSet:=CharSet.Auto)> _
-    Private Shared Function ChangeDisplaySettings(ByRef lpDevMode As ScreenResizer.DEVMODE, _
-      ByVal dwFlags As Integer) As Integer
-    End Function
-
     'Ask to confirm a change before it, and to keep the new mode after it
     Public bConfimPrompt As Boolean
     Public bRevertPrompt As Boolean
@@ -42,7 +30,7 @@ Public Class clsScreenRes
 
     Private Shared Function CurrentMode() As ScreenResizer.DEVMODE
         Dim DevM As ScreenResizer.DEVMODE
-        EnumDisplaySettings(Nothing, ENUM_CURRENT_SETTINGS, DevM)
+        ScreenResizer.EnumDisplaySettings(Nothing, ENUM_CURRENT_SETTINGS, DevM)
         Return DevM
     End Function
 
@@ -50,7 +38,7 @@ Public Class clsScreenRes
     Private Shared Function AllModes() As List(Of ScreenResizer.DEVMODE)
         Dim Modes As New List(Of ScreenResizer.DEVMODE)
         Dim DevM As ScreenResizer.DEVMODE
-        Do While EnumDisplaySettings(Nothing, Modes.Count, DevM)
+        Do While ScreenResizer.EnumDisplaySettings(Nothing, Modes.Count, DevM)
             Modes.Add(DevM)
         Loop
         Return Modes
@@ -112,17 +100,17 @@ Public Class clsScreenRes
         DevM.dmDisplayFrequency = iRefreshRate
 
         ' The mode is tested first, so the user is not asked about a mode the display refuses.
-        Dim strResult As String = ResultText(ChangeDisplaySettings(DevM, CDS_TEST))
+        Dim strResult As String = ResultText(ScreenResizer.ChangeDisplaySettings(DevM, CDS_TEST))
         If strResult <> "Success" Then Return strResult
         If bConfimPrompt AndAlso MsgBox("Change the resolution to " & iWidth & "x" & iHeight & ", " & iBPP & " bits, " & _
             iRefreshRate & " Hz?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then
             Return "The change was cancelled"
         End If
 
-        strResult = ResultText(ChangeDisplaySettings(DevM, 0))
+        strResult = ResultText(ScreenResizer.ChangeDisplaySettings(DevM, 0))
         If strResult = "Success" AndAlso bRevertPrompt AndAlso _
             MsgBox("Keep the new resolution?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then
-            ChangeDisplaySettings(OldMode, 0)
+            ScreenResizer.ChangeDisplaySettings(OldMode, 0)
             Return "The new resolution was not kept; the old one is back"
         End If
         Return strResult
@@ -130,7 +118,7 @@ Public Class clsScreenRes
 
     'Back to the mode the display had when this object was made
     Public Function Reset() As String
-        Return ResultText(ChangeDisplaySettings(OriginalMode, 0))
+        Return ResultText(ScreenResizer.ChangeDisplaySettings(OriginalMode, 0))
     End Function
 
     Private Shared Function ResultText(ByVal iResult As Integer) As String
