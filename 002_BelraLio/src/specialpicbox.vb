@@ -145,9 +145,9 @@ Public Class specialpicbox
     End Sub
 
     ''' <summary>
-    ''' Click comes after the box has toggled, so Checked is already the new state.
+    ''' Raised for every change of the box: its own click, the picture's, or Checked set from code.
     ''' </summary>
-    Private Sub checkbox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkbox.Click
+    Private Sub checkbox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkbox.CheckedChanged
         RaiseEvent CheckStateChange(checkbox.Checked, KeyCon)
         ' Repaints so the background colour matches the new state.
         Me.Refresh()

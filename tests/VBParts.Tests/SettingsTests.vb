@@ -193,6 +193,7 @@ Public Class SettingsTests
         For Each box As CheckBox In {Form.chkAltTab, Form.chkWinKeys, Form.chkMenKey, Form.chkLB, Form.chkMB, Form.chkRB, Form.chkScrollwheel, Form.spbNum7.checkbox, Form.ChkBackground, Form.chkAutoSave, Form.chkSCKActive, Form.chkRunBrowser}
             Click(box)
         Next
+        Click(Form.spbQ.PictureBox1)
         Using d As New Dialogs("OK", "OK")
             Click(Form.ChkTaskMan)
             Click(Form.chkStartMenu)
@@ -206,6 +207,7 @@ Public Class SettingsTests
         Dim cleared As Object() = Settings()
         CType(FormatterServices.GetUninitializedObject(GetType(Main)), Main).ReadConfigFile()
         Assert.Equal(saved, Settings())
+        Assert.True(MyKeyboard.MyKeyList.ContainsKey(CInt(Keys.Q)))
         ' Every setting but MergeButtons (which clears the single buttons) was changed.
         Assert.Equal(New Integer() {12}, Enumerable.Range(0, saved.Length).Where(Function(i) Equals(saved(i), cleared(i))).ToArray())
     End Sub

@@ -12,15 +12,19 @@ Public Class SpecialPicBoxTests
     End Sub
 
     <Fact>
-    Public Sub ClickingTheBoxRaisesCheckStateChangeWithStateAndKeyCon()
+    Public Sub EveryChangeOfTheBoxRaisesCheckStateChangeOnceWithStateAndKeyCon()
         Dim tile As New specialpicbox() With {.KeyCon = 49}
         Dim received As New List(Of Object)
         AddHandler tile.CheckStateChange, Sub(state As Boolean, keyCon As Integer)
                                               received.Add(state)
                                               received.Add(keyCon)
                                           End Sub
+        ' The box's own click, the picture's click, and Block All / Unblock All setting Checked.
         Click(tile.checkbox)
-        Assert.Equal(New Object() {True, 49}, received.ToArray())
+        Click(tile.PictureBox1)
+        tile.checkbox.Checked = True
+        tile.checkbox.Checked = True
+        Assert.Equal(New Object() {True, 49, False, 49, True, 49}, received.ToArray())
     End Sub
 
     <Fact>
