@@ -47,7 +47,7 @@ Public Class frmWizard
                     Exit Sub
                 End If
             End If
-            With WizConfigurationPage
+            With WizFinishPage
                 .HasNextButton = False
                 .HasFinishButton = True
                 .HasPreviousButton = True

@@ -53,9 +53,9 @@ Public Class Glow
             MaxForeStepDown = SystemColors.ActiveCaptionText.G
             MaxForeStepLeft = SystemColors.ActiveCaptionText.B
             'Range Determination (To)
-            MaxBackUp = &HCE
-            MaxBackDown = &H24
-            MaxBackLeft = &H1C
+            MaxBackUp = SystemColors.Control.R
+            MaxBackDown = SystemColors.Control.G
+            MaxBackLeft = SystemColors.Control.B
             MaxForeUp = SystemColors.ControlText.R
             MaxForeDown = SystemColors.ControlText.G
             MaxForeLeft = SystemColors.ControlText.B

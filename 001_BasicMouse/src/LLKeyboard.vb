@@ -234,25 +234,26 @@ Public Class LLKeyboard
         ' 
         '-----------------------------------------------------------------------------------------
         If General.ShortCutKeysActive Then
-            ' Checked only on key-down. The key is not swallowed (False), so the keystroke still
-            ' reaches the system after the event is raised.
-            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And (Hookstruct.vkCode = Asc("R")) And (MyWparam = WM_KEYDOWN)) Then
+            ' Checked only on key-down, with Alt, Ctrl and Shift held (the high bit of each state).
+            ' The key is not swallowed (False), so the keystroke still reaches the system after the
+            ' event is raised.
+            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("R")) And (MyWparam = WM_KEYDOWN)) Then
                 RaiseEvent EscapKeyPressed("R")
                 Return False
             End If
-            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And (Hookstruct.vkCode = Asc("E")) And (MyWparam = WM_KEYDOWN)) Then
+            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("E")) And (MyWparam = WM_KEYDOWN)) Then
                 RaiseEvent EscapKeyPressed("E")
                 Return False
             End If
-            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And (Hookstruct.vkCode = Asc("D")) And (MyWparam = WM_KEYDOWN)) Then
+            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("D")) And (MyWparam = WM_KEYDOWN)) Then
                 RaiseEvent EscapKeyPressed("D")
                 Return False
             End If
-            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And (Hookstruct.vkCode = Asc("Q")) And (MyWparam = WM_KEYDOWN)) Then
+            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("Q")) And (MyWparam = WM_KEYDOWN)) Then
                 RaiseEvent EscapKeyPressed("Q")
                 Return False
             End If
-            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And (Hookstruct.vkCode = Asc("C")) And (MyWparam = WM_KEYDOWN)) Then
+            If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("C")) And (MyWparam = WM_KEYDOWN)) Then
                 RaiseEvent EscapKeyPressed("C")
                 Return False
             End If
@@ -284,7 +285,7 @@ Public Class LLKeyboard
         '-----------------------------------------------------------------------------------------
         ' these are dedicated switched once the machine knows about
         '  ' we have to check for the ALT key + another secondary key now...
-        If BlockAltTab = True AndAlso (GetAsyncKeyState(Keys.Menu) And (Hookstruct.vkCode = VK_TAB)) Then
+        If BlockAltTab = True AndAlso (GetAsyncKeyState(Keys.Menu) And &H8000 And (Hookstruct.vkCode = VK_TAB)) Then
             Return (True)
         End If
 
@@ -385,9 +386,9 @@ Public Class LLKeyboard
         '   opteratet...
 
         RecordMode = True
+        ' As in HookKeyboard: an installed hook is kept, not overwritten by a second one.
+        If KeyboardHandle <> 0 Then Exit Sub
         hookproc = AddressOf KeyboardCallback
-        ' Each call installs a new hook and overwrites KeyboardHandle and hookproc, so unhook
-        ' before hooking again.
         KeyboardHandle = SetWindowsHookEx( _
             WH_KEYBOARD_LL, _
             hookproc, _

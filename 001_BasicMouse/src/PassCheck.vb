@@ -14,8 +14,8 @@ Public Class PassCheck
         Dim MyForm As frmExitPassword = My.Forms.frmExitPassword
         ' Cancel leaves PassReceived unchanged, so an earlier answer must not count.
         MyForm.PassReceived = Nothing
-        ' Shown modeless: the Activated handler hides and shows the form, which on Windows ends a
-        ' ShowDialog early and under Mono leaves it waiting for good. It is answered once it closes.
+        ' Shown modeless, so that the Activated handler may hide and show it to bring it to the
+        ' top. It is answered once it closes.
         MyForm.Show()
         Do While MyForm.Visible
             Application.DoEvents()

@@ -2437,7 +2437,7 @@ Partial Public Class frmBasicMouse
         Me.spbNumEnter.ChkLeft = 0
         Me.spbNumEnter.ChkTop = 112
         Me.spbNumEnter.Image = CType(resources.GetObject("spbNumEnter.Image"), System.Drawing.Image)
-        Me.spbNumEnter.KeyCon = 111
+        Me.spbNumEnter.KeyCon = 13
         Me.spbNumEnter.Location = New System.Drawing.Point(176, 208)
         Me.spbNumEnter.MyTextIndent = 5
         Me.spbNumEnter.Name = "spbNumEnter"
@@ -2581,7 +2581,7 @@ Partial Public Class frmBasicMouse
         Me.spbNumMinus.ChkLeft = 0
         Me.spbNumMinus.ChkTop = 40
         Me.spbNumMinus.Image = CType(resources.GetObject("spbNumMinus.Image"), System.Drawing.Image)
-        Me.spbNumMinus.KeyCon = 108
+        Me.spbNumMinus.KeyCon = 109
         Me.spbNumMinus.Location = New System.Drawing.Point(176, 8)
         Me.spbNumMinus.MyTextIndent = 15
         Me.spbNumMinus.Name = "spbNumMinus"

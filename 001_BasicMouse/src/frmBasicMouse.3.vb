@@ -351,9 +351,10 @@ Partial Public Class frmBasicMouse
             End If
         End If
 
-        ' chkBrowserPassword is checked only when a non-empty password was loaded above.
+        ' chkBrowserPassword is checked only when it was saved so and a non-empty password was
+        ' loaded above.
         If IsNothing(General.BrowsePassReq) = False Then
-            If chkPasswordEnabled.Checked Then
+            If chkPasswordEnabled.Checked And General.BrowsePassReq Then
 
                 chkBrowserPassword.Checked = True
 
@@ -430,8 +431,9 @@ Partial Public Class frmBasicMouse
 
         Try
             Dim MyCTRL As Control
-            ' MyKeyList is rebuilt from the boxes on every call.
+            ' MyKeyList and MyScanCodeList are rebuilt from the boxes on every call.
             General.MyKeyboard.MyKeyList.Clear()
+            General.MyKeyboard.MyScanCodeList.Clear()
 
             'tabkb1 toevoegen
             For Each MyCTRL In tabKB1.Controls

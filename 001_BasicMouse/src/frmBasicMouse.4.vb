@@ -157,6 +157,8 @@ Partial Public Class frmBasicMouse
         Dim pk As System.Drawing.Pen
         pk = New Pen(Drawing.Color.Black, 3)
         g.DrawRectangle(pk, r)
+        pk.Dispose()
+        g.Dispose()
 
     End Sub
 
@@ -224,7 +226,9 @@ Partial Public Class frmBasicMouse
     Private Sub ConnectImage2Box(ByVal MyFileName As String)
         Try
 
-            ' Image.FromFile keeps the file locked for as long as the image is in use.
+            ' Image.FromFile keeps the file locked for as long as the image is in use, so the
+            ' previous logo is disposed first.
+            If picAfbProg.Image IsNot Nothing Then picAfbProg.Image.Dispose()
             picAfbProg.Image = System.Drawing.Image.FromFile(MyFileName)
         Catch ex As Exception
             MsgBox("Error loading file!", MsgBoxStyle.Critical, "Valrolio BasicMouse and BasicBoard - 2008 ")
@@ -251,15 +255,16 @@ Partial Public Class frmBasicMouse
     End Sub
 
     Public Function CheckPhotoLength(ByVal TargetFile As String) As Boolean
-        Dim targetPic As New System.IO.FileStream(TargetFile, IO.FileMode.OpenOrCreate, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+        Using targetPic As New System.IO.FileStream(TargetFile, IO.FileMode.OpenOrCreate, IO.FileAccess.Read, IO.FileShare.ReadWrite)
 
-        ' 204800 bytes is 200 × 1024, the limit given in the "< 200 kb" message. A file of exactly
-        ' that size is rejected.
-        If targetPic.Length < 204800 Then
-            Return True
-        Else
-            Return False
-        End If
+            ' 204800 bytes is 200 × 1024, the limit given in the "< 200 kb" message. A file of
+            ' exactly that size is rejected.
+            If targetPic.Length < 204800 Then
+                Return True
+            Else
+                Return False
+            End If
+        End Using
 
     End Function
 
@@ -789,7 +794,8 @@ Partial Public Class frmBasicMouse
     Private Sub ChkTaskMan_CheckedChanged(sender As Object, e As EventArgs) Handles ChkTaskMan.CheckedChanged
 
 
-        If FullyLoaded Then
+        ' A box put back after a cancelled confirmation matches HideTaskMan again and asks nothing.
+        If FullyLoaded AndAlso ChkTaskMan.Checked <> HideTaskMan Then
             HideTaskMan = ChkTaskMan.Checked
             If HideTaskMan Then
                 ' The registry is written only when the user confirms with OK. The message says
@@ -803,7 +809,9 @@ Partial Public Class frmBasicMouse
                           = vbOK Then
                     Dim rt As New RegistryToolCAD
                     rt.SetKey(True)
-
+                Else
+                    HideTaskMan = False
+                    ChkTaskMan.Checked = False
                 End If
             Else
                 If MsgBox("Are you sure you want to enable the Task Manager next time you reboot this computer?",
@@ -811,6 +819,9 @@ Partial Public Class frmBasicMouse
                     = vbOK Then
                     Dim rt As New RegistryToolCAD
                     rt.SetKey(False)
+                Else
+                    HideTaskMan = True
+                    ChkTaskMan.Checked = True
                 End If
 
             End If
@@ -821,13 +832,12 @@ Partial Public Class frmBasicMouse
 
     Private Sub chkStartMenu_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkStartMenu.CheckedChanged
 
-        If FullyLoaded Then
+        ' The box put back after a cancel matches HideStartMenu again, so nothing is asked.
+        If FullyLoaded AndAlso chkStartMenu.Checked <> HideStartMenu Then
             If chkStartMenu.Checked Then
                 If MsgBox("Are you sure you want to disable the Start Menu?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                     HideStartMenu = chkStartMenu.Checked
                 Else
-                    ' Flipping the box back raises CheckedChanged again, so the opposite
-                    ' confirmation is then shown for the reverted state.
                     chkStartMenu.Checked = Not chkStartMenu.Checked
                 End If
             Else
@@ -852,7 +862,7 @@ Partial Public Class frmBasicMouse
         Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
             e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
             ' Paints a gray background, then the caption centred horizontally at y = 40.
-            e.Graphics.FillRectangle(New SolidBrush(Color.Gray), Me.ClientRectangle)
+            e.Graphics.FillRectangle(Brushes.Gray, Me.ClientRectangle)
             Dim factor As Short
             Dim myPen As Pen
             Dim rect As Rectangle
@@ -871,7 +881,7 @@ Partial Public Class frmBasicMouse
             ' CShort rounds to the nearest whole number, so the scale is always an integer. For
             ' example, 1366 / 160 = 8.54 gives a factor of 9.
             factor = CShort(scrWidth / Me.Width)
-            e.Graphics.DrawString(caption, textFont, New SolidBrush(Color.Black), CSng(textX), 40)
+            e.Graphics.DrawString(caption, textFont, Brushes.Black, CSng(textX), 40)
             myPen = New Pen(Color.Firebrick, 3)
             ' Both axes are divided by the width factor, so the preview is only true to scale when
             ' the box has the same aspect ratio as the screen. For a 1920-wide screen and a
@@ -879,6 +889,8 @@ Partial Public Class frmBasicMouse
             ' 30, 80, 60). An empty ScreenArea draws a zero-size rectangle at the top-left corner.
             rect = New Rectangle(CInt(MyMouse.ScreenArea.Left / factor), CInt(MyMouse.ScreenArea.Top / factor), CInt(MyMouse.ScreenArea.Width / factor), CInt(MyMouse.ScreenArea.Height / factor))
             e.Graphics.DrawRectangle(myPen, rect)
+            myPen.Dispose()
+            textFont.Dispose()
         End Sub
     End Class
 

@@ -41,14 +41,18 @@ Public Class frmExitPassword
 
     ''' <summary>
     ''' This runs on every activation, so the taskbar is hidden and the box emptied each time the
-    ''' dialog regains focus.
+    ''' dialog regains focus. The form is hidden and shown again only on its first activation of a
+    ''' showing (Show raises Activated again) and only when it isn't modal (hiding ends ShowDialog).
     ''' </summary>
     Private Sub frmExitPassword_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         SuspendLayout()
         Dim oZPos As New WindowPos
         oZPos.Move2Top(Me)
-        Me.Hide()
-        Me.Show()
+        If Not (IsActive Or Modal) Then
+            IsActive = True
+            Me.Hide()
+            Me.Show()
+        End If
 
         ResumeLayout()
 

@@ -36,10 +36,18 @@ Public Class frmScreenArea
             ' (40,20) draws at (40,20), 60 by 60. The board is cleared first so only the latest
             ' rectangle shows.
             g.DrawRectangle(pen, Math.Min(m_iInitX, e.X), Math.Min(m_iInitY, e.Y), Math.Abs(m_iInitX - e.X), Math.Abs(m_iInitY - e.Y))
+            g.Dispose()
+            pen.Dispose()
+            myBrush.Dispose()
+            Brush.Dispose()
 
             Return
 
         End If
+        g.Dispose()
+        pen.Dispose()
+        myBrush.Dispose()
+        Brush.Dispose()
 
     End Sub
 
@@ -83,6 +91,7 @@ Public Class frmScreenArea
         'Clear the drawing board.
         Dim g As Graphics = Graphics.FromHwnd(picScreenArea.Handle)
         g.Clear(Color.Gray)
+        g.Dispose()
     End Sub
 
     Private Sub btnStore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStore.Click

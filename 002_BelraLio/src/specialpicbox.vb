@@ -137,6 +137,7 @@ Public Class specialpicbox
         ' Text starts MyTextIndent pixels from the left and 5 from the top, over the stretched
         ' image.
         e.Graphics.DrawString(_Mynumber.ToString, MyFont, Brushes.Black, MyCLeft, MyCTop)
+        MyFont.Dispose()
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click

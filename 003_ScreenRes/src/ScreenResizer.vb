@@ -136,6 +136,8 @@ Public Class ScreenResizer
     'Set Resolution
     Public Function SetResolution(ByVal Width As Int32, ByVal Height As Int32, ByVal BitsPerPixel As Short) As Boolean
         Dim DevM As DEVMODE
+        ' The API reads dmSize to know the structure it is given.
+        DevM.dmSize = CShort(Marshal.SizeOf(GetType(DEVMODE)))
         ' Nothing selects the display the calling thread runs on, and mode 0 is the first listed
         ' mode. The fields not changed below keep that mode's values. If the call fails, no change
         ' is attempted.

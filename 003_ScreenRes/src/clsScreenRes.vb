@@ -30,6 +30,7 @@ Public Class clsScreenRes
 
     Private Shared Function CurrentMode() As ScreenResizer.DEVMODE
         Dim DevM As ScreenResizer.DEVMODE
+        DevM.dmSize = CShort(Runtime.InteropServices.Marshal.SizeOf(GetType(ScreenResizer.DEVMODE)))
         ScreenResizer.EnumDisplaySettings(Nothing, ENUM_CURRENT_SETTINGS, DevM)
         Return DevM
     End Function
@@ -38,6 +39,7 @@ Public Class clsScreenRes
     Private Shared Function AllModes() As List(Of ScreenResizer.DEVMODE)
         Dim Modes As New List(Of ScreenResizer.DEVMODE)
         Dim DevM As ScreenResizer.DEVMODE
+        DevM.dmSize = CShort(Runtime.InteropServices.Marshal.SizeOf(GetType(ScreenResizer.DEVMODE)))
         Do While ScreenResizer.EnumDisplaySettings(Nothing, Modes.Count, DevM)
             Modes.Add(DevM)
         Loop

@@ -90,6 +90,8 @@ Public Class frmScreenRes
 
 
         strReturn = ""
+        ' The resolution as the box shows it, picked or typed.
+        SplitResolution(cboResolution.Text)
         ' Val turns empty or non-numeric text into 0.
         strReturn = cScreen.ChangeResolution(iWidth, iHeight, Val(cboBPP.Text), Val(cboRefresh.Text))
         If strReturn = "Success" Then

@@ -6,6 +6,7 @@
  * low-level hooks and key state, a display with a mode table, the system arrow cursor and
  * the process's proxy setting. Built with gcc by the README's build command.
  */
+#include <stddef.h>
 #include <stdint.h>
 #include <stdlib.h>
 #include <string.h>
@@ -114,8 +115,8 @@ void mouse_event(uint32_t flags, int32_t dx, int32_t dy, int32_t data, uintptr_t
 /* ---------------------------------------------------------------- windows */
 
 int PostMessage(int hWnd, int msg, int wParam, void *lParam) { return 1; }
-int64_t OpenIcon(int64_t hWnd) { return 1; }
-int64_t SetForegroundWindow(int64_t hWnd) { return 1; }
+int OpenIcon(intptr_t hWnd) { return 1; }
+int SetForegroundWindow(intptr_t hWnd) { return 1; }
 int SetWindowPos(intptr_t hWnd, intptr_t after, int x, int y, int cx, int cy, unsigned flags) { return 1; }
 intptr_t GetModuleHandle(const char *name) { return 1; }
 
@@ -207,11 +208,12 @@ static void init_modes(void)
 static int display_width(void) { init_modes(); return modes[current_mode].width; }
 static int display_height(void) { init_modes(); return modes[current_mode].height; }
 
+/* As Windows, it needs the caller's dmSize: one that ends before the display fields is refused. */
 int EnumDisplaySettings(const char *device, int modeNum, DEVMODEA *dm)
 {
     init_modes();
     int i = modeNum == -1 ? current_mode : modeNum == -2 ? 0 : modeNum;
-    if (dm == NULL || i < 0 || i >= mode_count) return 0;
+    if (dm == NULL || dm->dmSize < (int)offsetof(DEVMODEA, rest) || i < 0 || i >= mode_count) return 0;
     memset(dm, 0, sizeof *dm);
     strcpy(dm->dmDeviceName, "\\\\.\\DISPLAY1");
     dm->dmSize = sizeof *dm;

@@ -68,6 +68,9 @@ Public Class InputTests
         Click(Window.chkMenKey)
         Assert.Equal(New Object() {False, True, True, True}, New Object() {MyKeyboard.BlockAll, MyKeyboard.BlockAltTab, MyKeyboard.BlockWinKeys, MyKeyboard.BlockMenKey})
         Assert.Equal(New Integer() {Keys.B}, KeysPassed(Keys.Apps, Keys.B))
+        Click(Window.spbNumMinus.PictureBox1)
+        Click(Window.spbNumEnter.PictureBox1)
+        Assert.Equal(New Integer() {Keys.Divide}, KeysPassed(Keys.Subtract, Keys.Return, Keys.Divide))
     End Sub
 
     <Fact>
@@ -153,6 +156,17 @@ Public Class InputTests
         Click(Window.btnRestoreDefCursor)
         Assert.DoesNotContain(GetCursor(), seen)
         Assert.NotEqual(IntPtr.Zero, GetCursor())
+    End Sub
+
+    <Fact>
+    Public Sub AButtonFadesBackToItsNormalColourWhenTheMouseLeaves()
+        Raise(Window.btnOK, "OnMouseEnter", EventArgs.Empty)
+        Dim frames As New List(Of Color)
+        AddHandler Window.btnOK.BackColorChanged, Sub() frames.Add(Window.btnOK.BackColor)
+        Raise(Window.btnOK, "OnMouseLeave", EventArgs.Empty)
+        ' 15 frames of the fade, then the exact normal colour.
+        Assert.Equal(16, frames.Count)
+        Assert.Equal(SystemColors.Control, frames.Last())
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -167,9 +167,10 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub CancelledStartMenuGoesBackAndTaskManagerIsEnabledAgain()
-        Using d As New Dialogs("Cancel", "OK", "OK", "OK")
+        Using d As New Dialogs("Cancel", "OK", "OK")
             Click(Form.chkStartMenu)
             Assert.False(Form.chkStartMenu.Checked Or HideStartMenu)
+            Assert.Single(d.Shown)
             Click(Form.ChkTaskMan)
             Click(Form.ChkTaskMan)
         End Using
