@@ -29,25 +29,24 @@ Public Class frmScreenArea
         myBrush = New SolidBrush(Color.Thistle)
         Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Point(10, 20), New Point(40, 70), Color.Red, Color.YellowGreen)
 
-        If m_bAllowDraw = True Then
-            'Clear, and draw a rectangle.
-            g.Clear(Color.Gray)
-            ' Min and Abs keep the size positive whichever way the drag goes: from (100,80) to
-            ' (40,20) draws at (40,20), 60 by 60. The board is cleared first so only the latest
-            ' rectangle shows.
-            g.DrawRectangle(pen, Math.Min(m_iInitX, e.X), Math.Min(m_iInitY, e.Y), Math.Abs(m_iInitX - e.X), Math.Abs(m_iInitY - e.Y))
+        Try
+            If m_bAllowDraw = True Then
+                'Clear, and draw a rectangle.
+                g.Clear(Color.Gray)
+                ' Min and Abs keep the size positive whichever way the drag goes: from (100,80) to
+                ' (40,20) draws at (40,20), 60 by 60. The board is cleared first so only the latest
+                ' rectangle shows.
+                g.DrawRectangle(pen, Math.Min(m_iInitX, e.X), Math.Min(m_iInitY, e.Y), Math.Abs(m_iInitX - e.X), Math.Abs(m_iInitY - e.Y))
+
+                Return
+
+            End If
+        Finally
             g.Dispose()
             pen.Dispose()
             myBrush.Dispose()
             Brush.Dispose()
-
-            Return
-
-        End If
-        g.Dispose()
-        pen.Dispose()
-        myBrush.Dispose()
-        Brush.Dispose()
+        End Try
 
     End Sub
 
