@@ -1,4 +1,0 @@
-Partial Public Class frmBasicMouse
-    Inherits System.Windows.Forms.Form
-
-End Class
