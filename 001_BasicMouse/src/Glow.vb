@@ -20,95 +20,93 @@ Public Class Glow
 
     Public Sub MouseEnterEvent(ByVal ctrl As Control, ByVal Hovering As Boolean)
 
-        ' Because this is True, the ElseIf below is simply the Hovering = True branch; each
-        ' branch sets all twelve range values.
-        Const ContinueBackgound As Boolean = True
-        Dim MaxBackStepUp As Int16
-        Dim MaxBackStepDown As Int16
-        Dim MaxBackStepLeft As Int16
-        Dim MaxForeStepUp As Int16
-        Dim MaxForeStepDown As Int16
-        Dim MaxForeStepLeft As Int16
-        Dim MaxBackUp As Int16
-        Dim MaxBackDown As Int16
-        Dim MaxBackLeft As Int16
-        Dim MaxForeUp As Int16
-        Dim MaxForeDown As Int16
-        Dim MaxForeLeft As Int16
+        ' Each branch sets all twelve range values.
+        Dim FromBackR As Int16
+        Dim FromBackG As Int16
+        Dim FromBackB As Int16
+        Dim FromForeR As Int16
+        Dim FromForeG As Int16
+        Dim FromForeB As Int16
+        Dim ToBackR As Int16
+        Dim ToBackG As Int16
+        Dim ToBackB As Int16
+        Dim ToForeR As Int16
+        Dim ToForeG As Int16
+        Dim ToForeB As Int16
 
-        Dim CurrentBackUp As Int16
-        Dim CurrentBackDown As Int16
-        Dim CurrentBackLeft As Int16
-        Dim CurrentForeUp As Int16
-        Dim CurrentForeDown As Int16
-        Dim CurrentForeLeft As Int16
+        Dim CurrentBackR As Int16
+        Dim CurrentBackG As Int16
+        Dim CurrentBackB As Int16
+        Dim CurrentForeR As Int16
+        Dim CurrentForeG As Int16
+        Dim CurrentForeB As Int16
         Dim Counter As Int16
         'Prepare ranges.
         If Hovering = False Then
             'Range Determination (From)
-            MaxBackStepUp = &HCE
-            MaxBackStepDown = &H24
-            MaxBackStepLeft = &H1C
-            MaxForeStepUp = SystemColors.ActiveCaptionText.R
-            MaxForeStepDown = SystemColors.ActiveCaptionText.G
-            MaxForeStepLeft = SystemColors.ActiveCaptionText.B
+            FromBackR = &HCE
+            FromBackG = &H24
+            FromBackB = &H1C
+            FromForeR = SystemColors.ActiveCaptionText.R
+            FromForeG = SystemColors.ActiveCaptionText.G
+            FromForeB = SystemColors.ActiveCaptionText.B
             'Range Determination (To)
-            MaxBackUp = SystemColors.Control.R
-            MaxBackDown = SystemColors.Control.G
-            MaxBackLeft = SystemColors.Control.B
-            MaxForeUp = SystemColors.ControlText.R
-            MaxForeDown = SystemColors.ControlText.G
-            MaxForeLeft = SystemColors.ControlText.B
-        ElseIf Hovering = ContinueBackgound Then
+            ToBackR = SystemColors.Control.R
+            ToBackG = SystemColors.Control.G
+            ToBackB = SystemColors.Control.B
+            ToForeR = SystemColors.ControlText.R
+            ToForeG = SystemColors.ControlText.G
+            ToForeB = SystemColors.ControlText.B
+        Else
             'Range Determination (From)
-            MaxBackStepUp = SystemColors.Control.R
-            MaxBackStepDown = SystemColors.Control.G
-            MaxBackStepLeft = SystemColors.Control.B
-            MaxForeStepUp = SystemColors.ControlText.R
-            MaxForeStepDown = SystemColors.ControlText.G
-            MaxForeStepLeft = SystemColors.ControlText.B
+            FromBackR = SystemColors.Control.R
+            FromBackG = SystemColors.Control.G
+            FromBackB = SystemColors.Control.B
+            FromForeR = SystemColors.ControlText.R
+            FromForeG = SystemColors.ControlText.G
+            FromForeB = SystemColors.ControlText.B
             'Range Determination (To)
-            MaxBackUp = &HCE
-            MaxBackDown = &H24
-            MaxBackLeft = &H1C
-            MaxForeUp = SystemColors.ActiveCaptionText.R
-            MaxForeDown = SystemColors.ActiveCaptionText.G
-            MaxForeLeft = SystemColors.ActiveCaptionText.B
+            ToBackR = &HCE
+            ToBackG = &H24
+            ToBackB = &H1C
+            ToForeR = SystemColors.ActiveCaptionText.R
+            ToForeG = SystemColors.ActiveCaptionText.G
+            ToForeB = SystemColors.ActiveCaptionText.B
         End If
 
 
         'Range Determinations (Calculations)
-        Dim MaxBackStepUpDn As Int16 = (MaxBackUp - MaxBackStepUp) / 16
-        Dim MaxBackStepDownDn As Int16 = (MaxBackDown - MaxBackStepDown) / 16
-        Dim MaxBackStepLeftDn As Int16 = (MaxBackLeft - MaxBackStepLeft) / 16
-        Dim MaxForeStepUpDn As Int16 = (MaxForeUp - MaxForeStepUp) / 16
-        Dim MaxForeStepDownDn As Int16 = (MaxForeDown - MaxForeStepDown) / 16
-        Dim MaxForeStepLeftDn As Int16 = (MaxForeLeft - MaxForeStepLeft) / 16
+        Dim StepBackR As Int16 = (ToBackR - FromBackR) / 16
+        Dim StepBackG As Int16 = (ToBackG - FromBackG) / 16
+        Dim StepBackB As Int16 = (ToBackB - FromBackB) / 16
+        Dim StepForeR As Int16 = (ToForeR - FromForeR) / 16
+        Dim StepForeG As Int16 = (ToForeG - FromForeG) / 16
+        Dim StepForeB As Int16 = (ToForeB - FromForeB) / 16
 
         'Loop Setting
-        CurrentBackUp = MaxBackStepUp
-        CurrentBackDown = MaxBackStepDown
-        CurrentBackLeft = MaxBackStepLeft
-        CurrentForeUp = MaxForeStepUp
-        CurrentForeDown = MaxForeStepDown
-        CurrentForeLeft = MaxForeStepLeft
+        CurrentBackR = FromBackR
+        CurrentBackG = FromBackG
+        CurrentBackB = FromBackB
+        CurrentForeR = FromForeR
+        CurrentForeG = FromForeG
+        CurrentForeB = FromForeB
 
         Counter = 0
         ' Runs 15 frames (Counter 0 to 14). In the example above red ends at 240 - 30 = 210,
         ' not 206, so the exact end colors are set after the loop.
         Do
             'Increment the value
-            CurrentBackUp += MaxBackStepUpDn
-            CurrentBackDown += MaxBackStepDownDn
-            CurrentBackLeft += MaxBackStepLeftDn
-            CurrentForeUp += MaxForeStepUpDn
-            CurrentForeDown += MaxForeStepDownDn
-            CurrentForeLeft += MaxForeStepLeftDn
+            CurrentBackR += StepBackR
+            CurrentBackG += StepBackG
+            CurrentBackB += StepBackB
+            CurrentForeR += StepForeR
+            CurrentForeG += StepForeG
+            CurrentForeB += StepForeB
             'Make sure we don't set the value too low
-            If CurrentBackUp < 0 Then CurrentBackUp = 0
-            If CurrentForeUp < 0 Then CurrentForeUp = 0
-            ctrl.BackColor = Color.FromArgb(CurrentBackUp, CurrentBackDown, CurrentBackLeft)
-            ctrl.ForeColor = Color.FromArgb(CurrentForeUp, CurrentForeDown, CurrentForeLeft)
+            If CurrentBackR < 0 Then CurrentBackR = 0
+            If CurrentForeR < 0 Then CurrentForeR = 0
+            ctrl.BackColor = Color.FromArgb(CurrentBackR, CurrentBackG, CurrentBackB)
+            ctrl.ForeColor = Color.FromArgb(CurrentForeR, CurrentForeG, CurrentForeB)
             ' The thread sleeps instead of returning to the message loop, so Refresh is needed
             ' to paint each frame right away.
             ctrl.Refresh()
@@ -120,7 +118,7 @@ Public Class Glow
         If Hovering = False Then
             ctrl.BackColor = SystemColors.Control
             ctrl.ForeColor = SystemColors.ControlText
-        ElseIf Hovering = ContinueBackgound Then
+        Else
             ctrl.BackColor = Color.FromArgb(&HCE, &H24, &H1C)
             ctrl.ForeColor = SystemColors.ActiveCaptionText
         End If
