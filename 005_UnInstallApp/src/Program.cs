@@ -12,15 +12,15 @@ namespace UnInstallApp
             {
                 // The program path comes first in this array but never matches "/u". Splitting on
                 // every '=' keeps only the text before a second '=', so "/u=a=b" passes "a".
-                string[] args1 = argument.Split(new char[] { '=' });
-                if (args1[0].ToLower() == "/u" && args1.Length > 1)
+                string[] parts = argument.Split(new char[] { '=' });
+                if (parts[0].ToLower() == "/u" && parts.Length > 1)
                 {
-                    string x64 = args1[1];
+                    string productCode = parts[1];
                     string sys_root = Environment.GetFolderPath(Environment.SpecialFolder.System);
                     Process p = new Process();
                     p.StartInfo.FileName = sys_root + @"\msiexec.exe";
                     // Quotes are stripped so the value stays one quoted msiexec argument.
-                    p.StartInfo.Arguments = " /i \"" + x64.Replace("\"", "") + "\"";
+                    p.StartInfo.Arguments = " /i \"" + productCode.Replace("\"", "") + "\"";
                     // Each "/u=" switch starts its own msiexec without waiting for it.
                     p.Start();
                 }
