@@ -18,7 +18,7 @@ Public Class clsScreenRes
     Private Const DM_DISPLAYFREQUENCY As Integer = &H400000
 
     'Ask to confirm a change before it, and to keep the new mode after it
-    Public bConfimPrompt As Boolean
+    Public bConfirmPrompt As Boolean
     Public bRevertPrompt As Boolean
 
     ' The mode the display had when this object was made; Reset goes back to it.
@@ -52,7 +52,7 @@ Public Class clsScreenRes
             Return CurrentMode().dmPelsWidth
         End Get
     End Property
-    Public ReadOnly Property height() As Integer
+    Public ReadOnly Property Height() As Integer
         Get
             Return CurrentMode().dmPelsHeight
         End Get
@@ -69,7 +69,7 @@ Public Class clsScreenRes
     End Property
     Public ReadOnly Property CurrentResolution() As String
         Get
-            Return Width & "x" & height
+            Return Width & "x" & Height
         End Get
     End Property
 
@@ -104,7 +104,7 @@ Public Class clsScreenRes
         ' The mode is tested first, so the user is not asked about a mode the display refuses.
         Dim strResult As String = ResultText(ScreenResizer.ChangeDisplaySettings(DevM, CDS_TEST))
         If strResult <> "Success" Then Return strResult
-        If bConfimPrompt AndAlso MsgBox("Change the resolution to " & iWidth & "x" & iHeight & ", " & iBPP & " bits, " & _
+        If bConfirmPrompt AndAlso MsgBox("Change the resolution to " & iWidth & "x" & iHeight & ", " & iBPP & " bits, " & _
             iRefreshRate & " Hz?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then
             Return "The change was cancelled"
         End If

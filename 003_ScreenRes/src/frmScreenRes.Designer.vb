@@ -25,7 +25,7 @@ Partial Class frmScreenRes
         Me.chkShowAllRes = New System.Windows.Forms.CheckBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
-        Me.btnCurrenResolution = New System.Windows.Forms.Button
+        Me.btnCurrentResolution = New System.Windows.Forms.Button
         Me.btnChangeRes = New System.Windows.Forms.Button
         Me.btnReset = New System.Windows.Forms.Button
         Me.btnExit = New System.Windows.Forms.Button
@@ -73,7 +73,7 @@ Partial Class frmScreenRes
         Me.TableLayoutPanel1.ColumnCount = 2
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.btnCurrenResolution, 1, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.btnCurrentResolution, 1, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.btnChangeRes, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.btnReset, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.btnExit, 0, 1)
@@ -85,14 +85,14 @@ Partial Class frmScreenRes
         Me.TableLayoutPanel1.Size = New System.Drawing.Size(200, 100)
         Me.TableLayoutPanel1.TabIndex = 21
         '
-        'btnCurrenResolution
+        'btnCurrentResolution
         '
-        Me.btnCurrenResolution.Location = New System.Drawing.Point(103, 53)
-        Me.btnCurrenResolution.Name = "btnCurrenResolution"
-        Me.btnCurrenResolution.Size = New System.Drawing.Size(94, 29)
-        Me.btnCurrenResolution.TabIndex = 14
-        Me.btnCurrenResolution.Text = "Current Res"
-        Me.btnCurrenResolution.Visible = False
+        Me.btnCurrentResolution.Location = New System.Drawing.Point(103, 53)
+        Me.btnCurrentResolution.Name = "btnCurrentResolution"
+        Me.btnCurrentResolution.Size = New System.Drawing.Size(94, 29)
+        Me.btnCurrentResolution.TabIndex = 14
+        Me.btnCurrentResolution.Text = "Current Res"
+        Me.btnCurrentResolution.Visible = False
         '
         'btnChangeRes
         '
@@ -195,7 +195,7 @@ Partial Class frmScreenRes
     Friend WithEvents chkShowAllRes As System.Windows.Forms.CheckBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents btnCurrenResolution As System.Windows.Forms.Button
+    Friend WithEvents btnCurrentResolution As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
     Friend WithEvents btnChangeRes As System.Windows.Forms.Button
     Friend WithEvents btnReset As System.Windows.Forms.Button

@@ -18,7 +18,7 @@ Public Class frmScreenRes
 
     Private Sub ScreenRes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        cScreen.bConfimPrompt = True
+        cScreen.bConfirmPrompt = True
         cScreen.bRevertPrompt = True
         bStandardResOnly = False
         InitComboboxes()
@@ -109,7 +109,7 @@ Public Class frmScreenRes
         UpdateComboboxes()
 
     End Sub
-    Private Sub btnCurrenResolution_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCurrenResolution.Click
+    Private Sub btnCurrentResolution_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCurrentResolution.Click
 
         strReturn = ""
         strReturn = cScreen.CurrentResolution

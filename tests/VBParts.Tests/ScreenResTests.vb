@@ -8,7 +8,7 @@ Public Class ScreenResTests
         Dim display As New clsScreenRes()
         Dim first As String = display.CurrentResolution
         Assert.Equal("Success", display.ChangeResolution(800, 600, 16, 75))
-        Assert.Equal(New Object() {"800x600", 800, 600, 16, 75}, New Object() {display.CurrentResolution, display.Width, display.height, display.CurrentBPP, display.CurrentRefreshRate})
+        Assert.Equal(New Object() {"800x600", 800, 600, 16, 75}, New Object() {display.CurrentResolution, display.Width, display.Height, display.CurrentBPP, display.CurrentRefreshRate})
         Assert.Equal("Success", display.Reset())
         Assert.Equal(first, display.CurrentResolution)
     End Sub
