@@ -45,7 +45,7 @@ Public Class IOTool
             WriteSetting(x, "ASKRESCHANGE", AskResChange)
             WriteSetting(x, "BLOCKALTTAB", MyKeyboard.BlockAltTab)
             WriteSetting(x, "BLOCKWINKEY", MyKeyboard.BlockWinKeys)
-            WriteSetting(x, "BLOCKMENUKEY", MyKeyboard.BlockMenKey)
+            WriteSetting(x, "BLOCKMENUKEY", MyKeyboard.BlockMenuKey)
             WriteSetting(x, "BLOCKLEFTMOUSE", MyMouse.LeftBlocked)
             WriteSetting(x, "BLOCKMIDDLEMOUSE", MyMouse.MiddleBlocked)
             WriteSetting(x, "BLOCKSCROLLWHEEL", MyMouse.ScrollWheelBlocked)

@@ -188,7 +188,7 @@ Public Class LLKeyboard
     ''' <summary>
     ''' Raised with the letter of an administrator hotkey (Ctrl+Alt+Shift plus R, E, D, Q or C).
     ''' </summary>
-    Public Event EscapKeyPressed(ByVal WhichKey As String)
+    Public Event EscapeKeyPressed(ByVal WhichKey As String)
 
     ''' <summary>
     ''' While True, IsHooked lets every key through once the administrator hotkeys have been
@@ -238,23 +238,23 @@ Public Class LLKeyboard
             ' The key is not swallowed (False), so the keystroke still reaches the system after the
             ' event is raised.
             If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("R")) And (MyWparam = WM_KEYDOWN)) Then
-                RaiseEvent EscapKeyPressed("R")
+                RaiseEvent EscapeKeyPressed("R")
                 Return False
             End If
             If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("E")) And (MyWparam = WM_KEYDOWN)) Then
-                RaiseEvent EscapKeyPressed("E")
+                RaiseEvent EscapeKeyPressed("E")
                 Return False
             End If
             If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("D")) And (MyWparam = WM_KEYDOWN)) Then
-                RaiseEvent EscapKeyPressed("D")
+                RaiseEvent EscapeKeyPressed("D")
                 Return False
             End If
             If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("Q")) And (MyWparam = WM_KEYDOWN)) Then
-                RaiseEvent EscapKeyPressed("Q")
+                RaiseEvent EscapeKeyPressed("Q")
                 Return False
             End If
             If (GetAsyncKeyState(Keys.Menu) And GetAsyncKeyState(VK_CONTROL) And GetAsyncKeyState(Keys.ShiftKey) And &H8000 And (Hookstruct.vkCode = Asc("C")) And (MyWparam = WM_KEYDOWN)) Then
-                RaiseEvent EscapKeyPressed("C")
+                RaiseEvent EscapeKeyPressed("C")
                 Return False
             End If
         End If
@@ -296,7 +296,7 @@ Public Class LLKeyboard
         ' BlockMenuKey:
         ' notice: Win95/98 defines VK_APPS as &H5D. this key is defined here by hex value. At the
         ' moment of development the system did not provide the constant.
-        If BlockMenKey = True AndAlso Hookstruct.vkCode = &H5D Then
+        If BlockMenuKey = True AndAlso Hookstruct.vkCode = &H5D Then
             Return (True)
         End If
 
@@ -334,7 +334,7 @@ Public Class LLKeyboard
     Public MyScanCodeList As New SortedList
     Public BlockAltTab As Boolean
     Public BlockWinKeys As Boolean
-    Public BlockMenKey As Boolean
+    Public BlockMenuKey As Boolean
     Public BlockAll As Boolean
     Public BlockBasic As Boolean
     Public BlockAdvanced As Boolean
@@ -369,7 +369,7 @@ Public Class LLKeyboard
               KeyboardHandle = SetWindowsHookEx( _
             WH_KEYBOARD_LL, _
                     hookproc, _
-                    General.MyKeyboard.GetModuleHandle(System.Diagnostics.Process.GetCurrentProcess.MainModule.ModuleName), _
+                    GetModuleHandle(System.Diagnostics.Process.GetCurrentProcess.MainModule.ModuleName), _
                     0)
 
         CheckHooked()

@@ -7,7 +7,7 @@ Public Class Main
     '################################# Public/static objects ################
     Public Shared Main1 As Main
     Public Shared MyRS As ScreenRes.ScreenResizer
-    Dim form1 As New frmBasicMouse
+    Dim MainForm As New frmBasicMouse
     Dim BrowserThread As System.Threading.Thread
 
     Public Sub New()
@@ -17,21 +17,21 @@ Public Class Main
         EndProg = False
         AutoEvent = New System.Threading.AutoResetEvent(False)
         Bezet = False
-        AddHandler MyKeyboard.EscapKeyPressed, AddressOf EscapeKeyPressed
+        AddHandler MyKeyboard.EscapeKeyPressed, AddressOf EscapeKeyPressed
     End Sub
 
     Private Sub GetScreenResAndResize()
-        Dim ThriDSX As Integer = Screen.PrimaryScreen.Bounds.Width
-        Dim ThriDSy As Integer = Screen.PrimaryScreen.Bounds.Height
-        ScrResWidth = ThriDSX
-        ScrResHeight = ThriDSy
+        Dim ScreenWidth As Integer = Screen.PrimaryScreen.Bounds.Width
+        Dim ScreenHeight As Integer = Screen.PrimaryScreen.Bounds.Height
+        ScrResWidth = ScreenWidth
+        ScrResHeight = ScreenHeight
         ScrResBPP = My.Computer.Screen.BitsPerPixel
-        If AskResChange And ThriDSX = 800 And ThriDSy = 600 Then
+        If AskResChange And ScreenWidth = 800 And ScreenHeight = 600 Then
             MyRS = New ScreenRes.ScreenResizer
             ScreenRes.frmScreenRes.ScreenResizer = MyRS
             MyRS.OldBPP = My.Computer.Screen.BitsPerPixel
-            MyRS.OldHeight = ThriDSy
-            MyRS.OldWidth = ThriDSX
+            MyRS.OldHeight = ScreenHeight
+            MyRS.OldWidth = ScreenWidth
             Dim ResChangeAnswer As MsgBoxResult = MsgBox("Resolution 800 X 600 detected!" + vbCrLf + _
                                                          "do you want to temporarily change to a higher resolution" + vbCrLf + _
                                                           "to be able to configure BasicMouse?", MsgBoxStyle.YesNo, "Resolution Detecter")
@@ -48,7 +48,7 @@ Public Class Main
 
     Sub ActivatePrevInstance(ByVal argStrAppToFind As String)
         '* This prepares variables for the process being found
-        Dim appProcess As New Process
+        Dim appProcess As Process
         Dim arrayProcess() As Process = System.Diagnostics.Process.GetProcessesByName(argStrAppToFind)
         Dim int64TargetWindowHandle As Long
 
@@ -62,10 +62,9 @@ Public Class Main
 
         '* This line checks its value and if it is still 0, leaves the sub.
         If int64TargetWindowHandle = 0 Then Exit Sub
-        Dim intHold As Long
         '* Otherwise the program brings to your screen the application with the caption carried by argStrAppToFind
-        intHold = OpenIcon(int64TargetWindowHandle)
-        intHold = SetForegroundWindow(int64TargetWindowHandle)
+        OpenIcon(int64TargetWindowHandle)
+        SetForegroundWindow(int64TargetWindowHandle)
         End
     End Sub
 
@@ -158,7 +157,7 @@ Public Class Main
                             MyKeyboard.BlockWinKeys = CType(x.GetAttribute("value"), Boolean)
                         End If
                         If x.GetAttribute("key") = "BLOCKMENUKEY" Then
-                            MyKeyboard.BlockMenKey = CType(x.GetAttribute("value"), Boolean)
+                            MyKeyboard.BlockMenuKey = CType(x.GetAttribute("value"), Boolean)
                         End If
                         If x.GetAttribute("key") = "BLOCKLEFTMOUSE" Then
                             MyMouse.LeftBlocked = CType(x.GetAttribute("value"), Boolean)
@@ -264,19 +263,19 @@ Public Class Main
             If CheckWizard() AndAlso BasicMode Then
                 RunSilentMode()
             Else
-                DiaAnswer = form1.ShowDialog()
+                DiaAnswer = MainForm.ShowDialog()
                 If DiaAnswer = DialogResult.OK Then
                     Timer = New System.Timers.Timer
                     Timer.Interval = "300000"
                     DemoTimer = New System.Timers.Timer
                     DemoTimer.Interval = "300000"
                     TrayIcon = New NotifyIcon
-                    TrayIcon.Icon = form1.Icon
+                    TrayIcon.Icon = MainForm.Icon
                     TrayIcon.Text = "BasicMouse & BasicBoard - Click to restore mouse settings"
                     TrayIcon.Visible = True
                     Timer_Elapsed(Nothing, Nothing)
-                    form1.Dispose()
-                    form1 = Nothing
+                    MainForm.Dispose()
+                    MainForm = Nothing
                     GC.Collect()
                     MyKeyboard.DisableKeyboard()
                     MyMouse.DisableMouse()
@@ -314,12 +313,12 @@ Public Class Main
         DemoTimer = New System.Timers.Timer
         DemoTimer.Interval = "300000"
         TrayIcon = New NotifyIcon
-        TrayIcon.Icon = form1.Icon
+        TrayIcon.Icon = MainForm.Icon
         TrayIcon.Text = "BasicMouse & BasicBoard - click to restore mouse settings"
         TrayIcon.Visible = True
         Timer_Elapsed(Nothing, Nothing)
-        form1.Dispose()
-        form1 = Nothing
+        MainForm.Dispose()
+        MainForm = Nothing
         GC.Collect()
         MyKeyboard.DisableKeyboard()
         MyMouse.DisableMouse()
@@ -391,7 +390,7 @@ Public Class Main
     Private Sub CheckResolution()
         Dim myScrNow As New ScreenRes.clsScreenRes
         Dim sw As Integer = myScrNow.Width
-        Dim sh As Integer = myScrNow.height
+        Dim sh As Integer = myScrNow.Height
         Dim sb As Int32 = myScrNow.CurrentBPP()
         If sw <> ScrResWidth Or sh <> ScrResHeight Or ScrResBPP <> sb Then
             ScreenRes.frmScreenRes.ScreenResizer.SetResolution(ScrResWidth, ScrResHeight, ScrResBPP)
@@ -412,7 +411,7 @@ Public Class Main
         MyKeyboard.BlockAltTab = False
         MyKeyboard.BlockWinKeys = False
         MyKeyboard.BlockAll = False
-        MyKeyboard.BlockMenKey = False
+        MyKeyboard.BlockMenuKey = False
         MyMouse.ScreenArea = New Rectangle()
         MyMouse.MergeButtons = False
         MyKeyboard.EnableKeyboard()
@@ -493,7 +492,7 @@ Public Class Main
             Case "E"
                 If MyKeyboard.Tolerate = False And MyMouse.Tolerate = False Then
                     'temporary password check
-                    If MyPC.c Then
+                    If MyPC.Passed Then
                         MyKeyboard.Tolerate = True
                         MyMouse.Tolerate = True
                         MsgBox("CTRL-ALT-SHIFT-E pressed, keyboard and mouse temporarily enabled!")
@@ -504,7 +503,7 @@ Public Class Main
                 End If
 
             Case "R"
-                If MyPC.c Then
+                If MyPC.Passed Then
                     'Restore screenres
                     Dim sw As Integer = Screen.PrimaryScreen.Bounds.Width
                     Dim sh As Integer = Screen.PrimaryScreen.Bounds.Height
@@ -516,7 +515,7 @@ Public Class Main
                     End If
                 End If
             Case "D"
-                If MyPC.c Then
+                If MyPC.Passed Then
                     If MyKeyboard.Tolerate Then
                         MyKeyboard.DisableKeyboard()
                         MyMouse.DisableMouse()
@@ -526,14 +525,14 @@ Public Class Main
                     End If
                 End If
             Case "Q"
-                If MyPC.c Then
+                If MyPC.Passed Then
                     MyKeyboard.EnableKeyboard()
                     MyMouse.EnableMouse()
                     MsgBox("CTRL-ALT-SHIFT-Q pressed, exiting BasicMouse and BasicBoard!")
                     Main1.TrayIconClicked()
                 End If
             Case "C"
-                If MyPC.c Then
+                If MyPC.Passed Then
                     MyKeyboard.EnableKeyboard()
                     MyMouse.EnableMouse()
                     MsgBox("CTRL-ALT-SHIFT-C pressed, restarting BasicMouse and BasicBoard!")

@@ -6,7 +6,7 @@ Public Class PassCheck
     ''' <summary>
     ''' True when no exit password is set, or when the text entered in frmExitPassword equals it.
     ''' </summary>
-    Public Function c() As Boolean
+    Public Function Passed() As Boolean
         If General.MyPWord Is Nothing OrElse General.MyPWord = "" Then Return True
 
         ' Held in a variable: a form closed after it was shown again without ShowDialog is

@@ -94,7 +94,7 @@ Partial Public Class frmBasicMouse
     Friend WithEvents tabKB1 As System.Windows.Forms.TabPage
     Friend WithEvents chkAltTab As System.Windows.Forms.CheckBox
     Friend WithEvents chkWinKeys As System.Windows.Forms.CheckBox
-    Friend WithEvents chkMenKey As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMenuKey As System.Windows.Forms.CheckBox
     Friend WithEvents GrpSettings As System.Windows.Forms.GroupBox
     Friend WithEvents chkLB As System.Windows.Forms.CheckBox
     Friend WithEvents chkRB As System.Windows.Forms.CheckBox

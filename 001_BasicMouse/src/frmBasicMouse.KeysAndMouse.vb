@@ -51,7 +51,7 @@ Partial Public Class frmBasicMouse
 
         btnOK.BackColor = Color.FromKnownColor(System.Drawing.KnownColor.Control)
         btnOK.ForeColor = Color.FromKnownColor(System.Drawing.KnownColor.ControlText)
-        StartSubThread1()
+        StartNotifierThread()
         ' This name must match the one read by GetRunAtStartup in Load.
         MyRt.SetRunAtStartup("BasicMouse", chkRunAtStartup.Checked)
 
@@ -237,9 +237,9 @@ Partial Public Class frmBasicMouse
 
                 chkProxy.Checked = True
                 ' The proxy is applied as soon as the form loads, before OK is pressed.
-                Dim PrxC As New Elnoro.ProxyClass
-                PrxC.SetProxyServer(General.ProxyServer)
-                PrxC = Nothing
+                Dim MyProxyServer As New Elnoro.ProxyClass
+                MyProxyServer.SetProxyServer(General.ProxyServer)
+                MyProxyServer = Nothing
             End If
         End If
 
@@ -318,8 +318,8 @@ Partial Public Class frmBasicMouse
             chkWinKeys.Checked = True
         End If
 
-        If General.MyKeyboard.BlockMenKey Then
-            chkMenKey.Checked = True
+        If General.MyKeyboard.BlockMenuKey Then
+            chkMenuKey.Checked = True
         End If
 
         If MyMouse.LeftBlocked Then chkLB.Checked = True
@@ -667,12 +667,12 @@ Partial Public Class frmBasicMouse
 
     End Sub
 
-    Private Sub chkMenKey_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMenKey.CheckedChanged
+    Private Sub chkMenuKey_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMenuKey.CheckedChanged
 
-        If chkMenKey.Checked Then
-            General.MyKeyboard.BlockMenKey = True
+        If chkMenuKey.Checked Then
+            General.MyKeyboard.BlockMenuKey = True
         Else
-            General.MyKeyboard.BlockMenKey = False
+            General.MyKeyboard.BlockMenuKey = False
         End If
 
     End Sub
@@ -767,8 +767,7 @@ Partial Public Class frmBasicMouse
             ' A zero handle means no cursor was obtained, and the system cursor is left unchanged.
             If Not General.hCursor.Equals(IntPtr.Zero) Then
                 ' The second argument selects which system cursor is replaced.
-                Dim Dummy As IntPtr = General.SetSystemCursor(General.hCursor, _
-                                                      32512)
+                General.SetSystemCursor(General.hCursor, General.OCR_NORMAL)
                 General.DestroyCursor(General.hCursor)
             End If
             Exit Sub
@@ -793,8 +792,7 @@ Partial Public Class frmBasicMouse
 
         General.hCursor = General.GetCursorHandle(CStr(myEnumerator.Key))
         If Not General.hCursor.Equals(IntPtr.Zero) Then
-            Dim Dummy As IntPtr = General.SetSystemCursor(General.hCursor, _
-                                                  32512)
+            General.SetSystemCursor(General.hCursor, General.OCR_NORMAL)
             General.DestroyCursor(General.hCursor)
         End If
     End Sub

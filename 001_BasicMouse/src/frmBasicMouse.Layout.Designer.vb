@@ -40,7 +40,7 @@ Partial Public Class frmBasicMouse
         Me.chkMB = New System.Windows.Forms.CheckBox
         Me.chkRB = New System.Windows.Forms.CheckBox
         Me.chkLB = New System.Windows.Forms.CheckBox
-        Me.chkMenKey = New System.Windows.Forms.CheckBox
+        Me.chkMenuKey = New System.Windows.Forms.CheckBox
         Me.chkWinKeys = New System.Windows.Forms.CheckBox
         Me.chkAltTab = New System.Windows.Forms.CheckBox
         Me.ToolTip2 = New System.Windows.Forms.ToolTip(Me.components)
@@ -466,7 +466,7 @@ Partial Public Class frmBasicMouse
         Me.GrpSettings.Controls.Add(Me.chkLB)
         Me.GrpSettings.Controls.Add(Me.chkAutoSave)
         Me.GrpSettings.Controls.Add(Me.ChkBackground)
-        Me.GrpSettings.Controls.Add(Me.chkMenKey)
+        Me.GrpSettings.Controls.Add(Me.chkMenuKey)
         Me.GrpSettings.Controls.Add(Me.chkWinKeys)
         Me.GrpSettings.Controls.Add(Me.chkAltTab)
         Me.GrpSettings.Location = New System.Drawing.Point(8, 19)
@@ -550,14 +550,14 @@ Partial Public Class frmBasicMouse
         Me.chkLB.Tag = "pro"
         Me.chkLB.Text = "Disable left mouse button"
         '
-        'chkMenKey
+        'chkMenuKey
         '
-        Me.chkMenKey.Location = New System.Drawing.Point(334, 120)
-        Me.chkMenKey.Name = "chkMenKey"
-        Me.chkMenKey.Size = New System.Drawing.Size(136, 32)
-        Me.chkMenKey.TabIndex = 4
-        Me.chkMenKey.Tag = ""
-        Me.chkMenKey.Text = "Disable Menu Key"
+        Me.chkMenuKey.Location = New System.Drawing.Point(334, 120)
+        Me.chkMenuKey.Name = "chkMenuKey"
+        Me.chkMenuKey.Size = New System.Drawing.Size(136, 32)
+        Me.chkMenuKey.TabIndex = 4
+        Me.chkMenuKey.Tag = ""
+        Me.chkMenuKey.Text = "Disable Menu Key"
         '
         'chkWinKeys
         '

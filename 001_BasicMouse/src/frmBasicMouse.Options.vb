@@ -135,20 +135,20 @@ Partial Public Class frmBasicMouse
     End Sub
 
     Private Sub CheckResAndDrawBox()
-        Dim shotx As Short
-        Dim shoty As Short
+        Dim scrWidth As Short
+        Dim scrHeight As Short
 
-        shotx = Screen.PrimaryScreen.Bounds.Width
-        shoty = Screen.PrimaryScreen.Bounds.Height
+        scrWidth = Screen.PrimaryScreen.Bounds.Width
+        scrHeight = Screen.PrimaryScreen.Bounds.Height
 
         'decided to use the full resolution
-        Dim wi As Integer
-        Dim he As Integer
+        Dim boxWidth As Integer
+        Dim boxHeight As Integer
 
         ' This is one tenth of the screen size; for example, 1920 × 1080 gives a 192 × 108 box.
-        wi = CInt(shotx / 10)
-        he = CInt(shoty / 10)
-        Dim r As New Rectangle(0, 0, wi, he)
+        boxWidth = CInt(scrWidth / 10)
+        boxHeight = CInt(scrHeight / 10)
+        Dim r As New Rectangle(0, 0, boxWidth, boxHeight)
 
         ' The box is drawn straight onto the window rather than in OnPaint, so it is gone after
         ' the next repaint.
@@ -203,21 +203,21 @@ Partial Public Class frmBasicMouse
 
     End Sub
 
-    Private Sub StartSubThread1()
+    Private Sub StartNotifierThread()
         Try
             ' An earlier notifier thread is aborted first, so only one runs at a time.
-            If SubThread1 IsNot Nothing Then
-                SubThread1.Abort()
+            If NotifierThread IsNot Nothing Then
+                NotifierThread.Abort()
             End If
-            SubThread1 = New System.Threading.Thread(AddressOf ShowTaskbarNotifier)
-            SubThread1.Name = "SubThread 1"
-            SubThread1.Priority = ThreadPriority.Highest
+            NotifierThread = New System.Threading.Thread(AddressOf ShowTaskbarNotifier)
+            NotifierThread.Name = "NotifierThread"
+            NotifierThread.Priority = ThreadPriority.Highest
             ' As a background thread, it does not keep the process alive when the form closes.
-            SubThread1.IsBackground = True
-            SubThread1.Start()
+            NotifierThread.IsBackground = True
+            NotifierThread.Start()
         Catch ex As System.Exception
-            If SubThread1 IsNot Nothing Then
-                SubThread1.Abort()
+            If NotifierThread IsNot Nothing Then
+                NotifierThread.Abort()
             End If
         End Try
 
@@ -268,7 +268,7 @@ Partial Public Class frmBasicMouse
 
     End Function
 
-    Private Sub chkAllLeft_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMergeButtons.CheckedChanged
+    Private Sub chkMergeButtons_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMergeButtons.CheckedChanged
         CheckMouseButtons()
     End Sub
 
@@ -442,12 +442,12 @@ Partial Public Class frmBasicMouse
 
     Private Sub tsMailBug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsMailBug.Click
 
-        Dim MailproLog As New Process
+        Dim MailBugReport As New Process
         ' A MailTo: file name opens the default mail client.
-        MailproLog.StartInfo.FileName = "MailTo:support@product-support.example"
-        MailproLog.StartInfo.Arguments = ""
-        MailproLog.EnableRaisingEvents = True
-        MailproLog.Start()
+        MailBugReport.StartInfo.FileName = "MailTo:support@product-support.example"
+        MailBugReport.StartInfo.Arguments = ""
+        MailBugReport.EnableRaisingEvents = True
+        MailBugReport.Start()
 
 
     End Sub
@@ -566,7 +566,7 @@ Partial Public Class frmBasicMouse
 
     End Sub
 
-    Private Sub chkBasicBrowser_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkRunBrowser.CheckedChanged
+    Private Sub chkRunBrowser_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkRunBrowser.CheckedChanged
 
         'run the browser during logon?
         If FullyLoaded = True Then

@@ -30,7 +30,7 @@ Partial Public Class frmBasicMouse
     ''' WinForms controls belong to the thread that created them, so work on this thread has to
     ''' marshal through Invoke or BeginInvoke to touch the form.
     ''' </summary>
-    Dim SubThread1 As Thread
+    Dim NotifierThread As Thread
     Dim FullyLoaded As Boolean
     ''' <summary>
     ''' Field initializers such as this one, MyHashTable and assem run right after MyBase.New and

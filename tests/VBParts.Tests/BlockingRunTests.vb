@@ -131,7 +131,7 @@ Friend Class Blocking
 
         ' Each Main hooks its hotkey handler to the one keyboard: none but this run's may answer.
         Private Shared Sub Unwire()
-            GetType(LLKeyboard).GetField("EscapKeyPressedEvent", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(MyKeyboard, Nothing)
+            GetType(LLKeyboard).GetField("EscapeKeyPressedEvent", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(MyKeyboard, Nothing)
         End Sub
 
         Public Shared Function Config() As String

@@ -65,8 +65,8 @@ Public Class InputTests
         Click(Window.chkDisableAll)
         Click(Window.chkAltTab)
         Click(Window.chkWinKeys)
-        Click(Window.chkMenKey)
-        Assert.Equal(New Object() {False, True, True, True}, New Object() {MyKeyboard.BlockAll, MyKeyboard.BlockAltTab, MyKeyboard.BlockWinKeys, MyKeyboard.BlockMenKey})
+        Click(Window.chkMenuKey)
+        Assert.Equal(New Object() {False, True, True, True}, New Object() {MyKeyboard.BlockAll, MyKeyboard.BlockAltTab, MyKeyboard.BlockWinKeys, MyKeyboard.BlockMenuKey})
         Assert.Equal(New Integer() {Keys.B}, KeysPassed(Keys.Apps, Keys.B))
         Click(Window.spbNumMinus.PictureBox1)
         Click(Window.spbNumEnter.PictureBox1)
@@ -178,7 +178,7 @@ Public Class InputTests
         MyKeyboard.BlockAll = False
         MyKeyboard.BlockAltTab = False
         MyKeyboard.BlockWinKeys = False
-        MyKeyboard.BlockMenKey = False
+        MyKeyboard.BlockMenuKey = False
         MyKeyboard.Tolerate = False
         MyMouse = New LLMouse
         Call New RegistryTool().SetKey("ShowTD", ShowTD)

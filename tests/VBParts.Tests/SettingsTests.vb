@@ -191,7 +191,7 @@ Public Class SettingsTests
         Leave(Form.txtProxy, "localhost:8080")
         Click(Form.chkRunProg)
         Leave(Form.txtRunProg, "/bin/true")
-        For Each box As CheckBox In {Form.chkAltTab, Form.chkWinKeys, Form.chkMenKey, Form.chkLB, Form.chkMB, Form.chkRB, Form.chkScrollwheel, Form.spbNum7.checkbox, Form.ChkBackground, Form.chkAutoSave, Form.chkSCKActive, Form.chkRunBrowser}
+        For Each box As CheckBox In {Form.chkAltTab, Form.chkWinKeys, Form.chkMenuKey, Form.chkLB, Form.chkMB, Form.chkRB, Form.chkScrollwheel, Form.spbNum7.checkbox, Form.ChkBackground, Form.chkAutoSave, Form.chkSCKActive, Form.chkRunBrowser}
             Click(box)
         Next
         Click(Form.spbQ.PictureBox1)
@@ -215,7 +215,7 @@ Public Class SettingsTests
 
     Private Shared Function Settings() As Object()
         Return New Object() {CFGBGMode, CFGAutoSave, MyPicFile, RunBrowser, AskResChange,
-            MyKeyboard.BlockAltTab, MyKeyboard.BlockWinKeys, MyKeyboard.BlockMenKey,
+            MyKeyboard.BlockAltTab, MyKeyboard.BlockWinKeys, MyKeyboard.BlockMenuKey,
             MyMouse.LeftBlocked, MyMouse.MiddleBlocked, MyMouse.ScrollWheelBlocked, MyMouse.RightBlocked, MyMouse.MergeButtons,
             ShortCutKeysActive, HideTaskMan, HideStartMenu, MyMouse.ScreenArea, MyPWord, BrowsePassReq, ProxyServer, UseProxy, RunProg, UseRunProg,
             String.Join(",", MyKeyboard.MyKeyList.Keys.Cast(Of Object)),
@@ -224,7 +224,7 @@ Public Class SettingsTests
 
     Private Shared Sub Reset()
         CFGBGMode = False : CFGAutoSave = False : MyPicFile = Nothing : RunBrowser = True : AskResChange = True
-        MyKeyboard.BlockAltTab = False : MyKeyboard.BlockWinKeys = False : MyKeyboard.BlockMenKey = False : MyKeyboard.MyKeyList.Clear()
+        MyKeyboard.BlockAltTab = False : MyKeyboard.BlockWinKeys = False : MyKeyboard.BlockMenuKey = False : MyKeyboard.MyKeyList.Clear()
         MyMouse.LeftBlocked = False : MyMouse.MiddleBlocked = False : MyMouse.ScrollWheelBlocked = False : MyMouse.RightBlocked = False
         MyMouse.MergeButtons = False : MyMouse.ScreenArea = Rectangle.Empty
         ShortCutKeysActive = False : HideTaskMan = False : HideStartMenu = False : MyWSCol.Clear()
