@@ -1,6 +1,6 @@
 // Stand-in for the TaskBarNotifier component: a skinned pop-up window that rises at the bottom
 // right of the screen, shows a title and a text, stays a while and sinks away again. Written
-// from its callers in 001_BasicMouse (frmBasicMouse*.vb).
+// from its callers in BasicMouse (frmBasicMouse*.vb).
 using System;
 using System.Diagnostics;
 using System.Drawing;
