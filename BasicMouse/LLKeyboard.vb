@@ -293,10 +293,8 @@ Public Class LLKeyboard
         If BlockWinKeys = True AndAlso (Hookstruct.vkCode = VK_LWIN Or Hookstruct.vkCode = VK_RWIN) Then
             Return(True)
         End If
-        ' BlockMenuKey:
-        ' notice: Win95/98 defines VK_APPS as &H5D. this key is defined here by hex value. At the
-        ' moment of development the system did not provide the constant.
-        If BlockMenuKey = True AndAlso Hookstruct.vkCode = &H5D Then
+        ' BlockMenuKey: the application (menu) key, VK_APPS.
+        If BlockMenuKey = True AndAlso Hookstruct.vkCode = Keys.Apps Then
             Return (True)
         End If
 
