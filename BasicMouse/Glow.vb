@@ -12,13 +12,13 @@ Public Class Glow
     '
     '      Examples:
     '					Dim MyGlow As New Glow
-    '					MyGlow.MouseEnterEvent(Me.BtnOK, True)
-    '					MyGlow.MouseEnterEvent(Me.BtnOK, False)
+    '					MyGlow.Fade(Me.BtnOK, True)
+    '					MyGlow.Fade(Me.BtnOK, False)
     '
     '				 Hovering: True applies the glow, False removes the glow
     '
 
-    Public Sub MouseEnterEvent(ByVal ctrl As Control, ByVal Hovering As Boolean)
+    Public Sub Fade(ByVal ctrl As Control, ByVal Hovering As Boolean)
 
         ' Each branch sets all twelve range values.
         Dim FromBackR As Int16

@@ -79,7 +79,7 @@ Partial Public Class frmBasicMouse
         Dim myButton As Control
         myButton = CType(sender, Control)
         Dim myGlow As New Glow
-        myGlow.MouseEnterEvent(myButton, True)
+        myGlow.Fade(myButton, True)
 
 
     End Sub
@@ -91,8 +91,8 @@ Partial Public Class frmBasicMouse
 
         Dim myButton As Control
         myButton = CType(sender, Control)
-        Dim myGLow As New Glow
-        myGLow.MouseEnterEvent(myButton, False)
+        Dim myGlow As New Glow
+        myGlow.Fade(myButton, False)
     End Sub
 
 
